@@ -297,6 +297,7 @@ Public Class Mainmenu
         'Wenn mehr als ein Tabellenblatt im Dokument ist soll der Benutzer auswählen können welches
         'Tabellenblatt zu verwenden ist  
         If listExelsheets.Count > 1 Then
+            SetReceiveExcelsheet = ""
             worksheetdisplay.SetReceive(listExelsheets)
             worksheetdisplay.ShowDialog()
             'Den Wert in der Form zu setzen hat nicht funktioniert aber damit können wir in der Form auf das Mainmenu zugreifen

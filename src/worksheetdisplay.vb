@@ -18,7 +18,7 @@ Public Class worksheetdisplay
         Me.Panel1.Height = 35
         For Each c As Control In Me.Panel1.Controls
             Dim cname = TypeName(c)
-            If TypeName(c) = "Button" Then
+            If TypeName(c) = "RadioButton" Then
                 Me.Panel1.Controls.Clear()
                 Me.Panel1.Controls.Remove(c)
             End If
