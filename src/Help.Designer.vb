@@ -44,7 +44,7 @@ Partial Class Help
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(12, 374)
+        Me.Label2.Location = New System.Drawing.Point(12, 344)
         Me.Label2.Name = "Label2"
         Me.Label2.TabIndex = 1
         Me.Label2.Text = "Name der Ausgabedatei"
@@ -92,14 +92,14 @@ Partial Class Help
         Me.RichTextBox3.Location = New System.Drawing.Point(15, 208)
         Me.RichTextBox3.Name = "RichTextBox3"
         Me.RichTextBox3.ReadOnly = True
-        Me.RichTextBox3.Size = New System.Drawing.Size(700, 90)
+        Me.RichTextBox3.Size = New System.Drawing.Size(700, 60)
         Me.RichTextBox3.TabIndex = 6
         '
         'RichTextBox4
         '
         Me.RichTextBox4.BackColor = System.Drawing.SystemColors.Window
         Me.RichTextBox4.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.RichTextBox4.Location = New System.Drawing.Point(15, 306)
+        Me.RichTextBox4.Location = New System.Drawing.Point(15, 276)
         Me.RichTextBox4.Name = "RichTextBox4"
         Me.RichTextBox4.ReadOnly = True
         Me.RichTextBox4.Size = New System.Drawing.Size(700, 60)
@@ -108,7 +108,7 @@ Partial Class Help
         'TextBox1
         '
         Me.TextBox1.BackColor = System.Drawing.SystemColors.Window
-        Me.TextBox1.Location = New System.Drawing.Point(15, 392)
+        Me.TextBox1.Location = New System.Drawing.Point(15, 362)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.ReadOnly = True
         Me.TextBox1.Size = New System.Drawing.Size(700, 20)
@@ -119,7 +119,7 @@ Partial Class Help
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Window
-        Me.ClientSize = New System.Drawing.Size(730, 425)
+        Me.ClientSize = New System.Drawing.Size(730, 395)
         Me.Controls.Add(Me.TextBox1)
         Me.Controls.Add(Me.RichTextBox4)
         Me.Controls.Add(Me.RichTextBox3)
