@@ -152,10 +152,10 @@ Public Class Mainmenu
                     Dim messenger As New Message
                     messenger.FormBorderStyle = FormBorderStyle.FixedDialog
 
-                    ' splittedCSV is a directory path, so the dialog shows it with a trailing
-                    ' backslash.
+                    ' splittedCSV is the directory of the parts, so the dialog shows it with a
+                    ' trailing backslash.
                     If splittedCSV <> "" Then
-                        messenger.Label2.Text = System.IO.Path.GetDirectoryName(splittedCSV) & "\"
+                        messenger.Label2.Text = splittedCSV & "\"
                         messenger.ShowDialog()
                         TextBox2.Text = splittedCSV & "\"
                         TextBox3.Text = Translation.GetString("mainmenu_splitCSVstring")
@@ -284,6 +284,8 @@ Public Class Mainmenu
         'Alle verfügbaren Tabellenblattnamen erfassen 
         dtSheetName = objConnection.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, Nothing)
         int_ExcelSheets = 0
+        ' Names left by an earlier run that failed before clearing the list are dropped first.
+        listExelsheets.Clear()
         'Alle Tabellenblattnamen in eine Liste einfügen
         For Each dr In dtSheetName.Rows
 
@@ -312,6 +314,7 @@ Public Class Mainmenu
         If strSheetToBeExported = "" Then
             MsgBox(Translation.GetString("mainmenu_error3content"), MsgBoxStyle.Exclamation, Translation.GetString("mainmenu_error3header"))
             listExelsheets.Clear()
+            objConnection.Close()
             exceptionsmessenger = True
             Return Nothing
         End If
@@ -347,7 +350,14 @@ Public Class Mainmenu
 
         'Grabbing the data
         oleDBDataAdapter.SelectCommand = oleDBCommand
-        oleDBDataAdapter.Fill(dsData, "XLData")
+        Try
+            oleDBDataAdapter.Fill(dsData, "XLData")
+        Catch
+            ' A sheet that cannot be read leaves neither the CSV file nor the workbook open.
+            swS.Close()
+            objConnection.Close()
+            Throw
+        End Try
         Dim rowCount As Integer = dsData.Tables(0).Rows.Count
         Dim colCount As Integer = dsData.Tables(0).Columns.Count
 
@@ -362,9 +372,10 @@ Public Class Mainmenu
         For i As Integer = 0 To colCount - 1
             If i = colCount - 1 Then
                 ' Umlauts are replaced only in the header. Data cells keep their characters.
-                currLine += """" & replaceUmlaute(dsData.Tables(0).Columns(i).ColumnName).ToString().Trim() & """"
+                ' A quote inside a field is doubled, here and in the data rows.
+                currLine += """" & replaceUmlaute(dsData.Tables(0).Columns(i).ColumnName).ToString().Trim().Replace("""", """""") & """"
             Else
-                currLine += """" & replaceUmlaute(dsData.Tables(0).Columns(i).ColumnName).ToString().Trim() & """" & strDelim
+                currLine += """" & replaceUmlaute(dsData.Tables(0).Columns(i).ColumnName).ToString().Trim().Replace("""", """""") & """" & strDelim
             End If
         Next
         'First Line in Datei Ausgeben bzw. Zeile
@@ -377,9 +388,9 @@ Public Class Mainmenu
             For i As Integer = 0 To colCount - 1
                 If i = colCount - 1 Then
                     ' DBNull.ToString() gives "", so empty cells are written as "".
-                    currLine += """" & dsData.Tables(0).Rows(intRow)(i).ToString().Trim() & """"
+                    currLine += """" & dsData.Tables(0).Rows(intRow)(i).ToString().Trim().Replace("""", """""") & """"
                 Else
-                    currLine += """" & dsData.Tables(0).Rows(intRow)(i).ToString().Trim() & """" & strDelim
+                    currLine += """" & dsData.Tables(0).Rows(intRow)(i).ToString().Trim().Replace("""", """""") & """" & strDelim
                 End If
             Next
             'Schreiben
@@ -481,9 +492,9 @@ Public Class Mainmenu
             exceptionoccured = exceptionsmessenger
         End Try
 
-        'Read from data with the encoding default
+        'Read the CSV in its encoding: UTF-8, or the default one that subConvertFromUTF8 wrote
         sr = New IO.StreamWriter(strPathNameTMP)
-        Dim sw = New IO.StreamReader(strPathName)
+        Dim sw = New IO.StreamReader(strPathName, If(CheckBox1.Checked, System.Text.Encoding.UTF8, System.Text.Encoding.Default))
 
         While sw.Peek >= 0
             ' With the header box checked, the first line is kept in srTMP and written to file_0,

@@ -75,6 +75,7 @@ Public Class openscreen
 
         If reg IsNot Nothing Then
             RegWertFrage = reg.GetValue(wert)
+            reg.Close()
         Else
             RegWertFrage = ""
         End If

@@ -51,6 +51,13 @@ Public Class ConvertTests
         Assert.AreEqual(csv, CType(Shown.Single(), Message).Label2.Text.Replace("\", "/"))
         Assert.AreEqual({Path.GetDirectoryName(csv), "one_Daten.csv"}, {main.TextBox2.Text, main.TextBox3.Text})
         Assert.IsEmpty(Messages)
+
+        ' A quote in a cell or a column name is doubled, so the fields stay apart.
+        Dim quotes = Workbook("quotes.xlsx")
+        Choose(main, quotes)
+        Dialogs.Run(AddressOf main.Button3.PerformClick)
+        Assert.AreEqual({"""Artikel"";""Groesse """"Zoll""""""", """Monitor """"Pro"""""";""24"""""""},
+                        File.ReadAllLines(Path.Combine(Path.GetDirectoryName(quotes), "quotes_Daten.csv")))
     End Sub
 
     <Test>
@@ -81,6 +88,20 @@ Public Class ConvertTests
         Assert.IsEmpty(Shown)
         Assert.AreEqual({"", "", ""}, {main.TextBox1.Text, main.TextBox2.Text, main.TextBox3.Text})
         Assert.AreEqual({"bad.xlsx", "one.xlsx"}, Directory.GetFiles(Path.GetDirectoryName(bad)).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n))
+
+        ' A run that fails after reading the sheet names, here on a folder named as the CSV, leaves
+        ' no names behind: the next run converts the one sheet without asking.
+        Dim book = Workbook("one.xlsx")
+        Dim csv = Path.Combine(Path.GetDirectoryName(book), "one_Daten.csv")
+        Directory.CreateDirectory(csv)
+        Choose(main, book)
+        Dialogs.Run(AddressOf main.Button3.PerformClick)
+        Assert.AreEqual(1, Messages.Count)
+        Directory.Delete(csv)
+        Choose(main, book)
+        Dialogs.Run(AddressOf main.Button3.PerformClick)
+        Assert.IsInstanceOf(Of Message)(Shown.Single())
+        Assert.AreEqual(oneSheet, File.ReadAllLines(csv, Encoding.UTF8))
     End Sub
 
     <Test>
@@ -153,5 +174,20 @@ Public Class ConvertTests
 
         Assert.AreEqual({"*** Excel to CSV Converter ***|1001 rows were written to the part files."}, Messages)
         Assert.AreEqual({parts & "\", "file_0.csv, file_500.csv, ... (500 rows each)"}, {main.TextBox2.Text, main.TextBox3.Text})
+
+        ' With the UTF-8 box unchecked, parts are read in the default encoding that the CSV was
+        ' rewritten in; here that is Windows' ANSI code page, as on a Windows or Latin-1 system.
+        Dim defaultEncoding = GetType(Encoding).GetField("defaultEncoding", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        Dim systemDefault = Encoding.Default
+        defaultEncoding.SetValue(Nothing, Encoding.GetEncoding(1252))
+        Try
+            main.CheckBox1.Checked = False
+            Dim book = Workbook("one.xlsx")
+            Choose(main, book)
+            Dialogs.Run(AddressOf main.Button3.PerformClick)
+            Assert.AreEqual(oneSheet, File.ReadAllLines(Path.Combine(Path.GetDirectoryName(book), "one_Daten", "file_0.csv"), Encoding.UTF8))
+        Finally
+            defaultEncoding.SetValue(Nothing, systemDefault)
+        End Try
     End Sub
 End Class
