@@ -6,12 +6,12 @@ Imports System
 Public Class openscreen
     Private LocRM As Resources.ResourceManager = New Resources.ResourceManager("ExcelToCSVConverter.WinFormStrings", GetType(openscreen).Assembly)
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim pfad2 As String = "SOFTWARE\quasarix\ExcelToCSVConverter"
+    Private Sub openscreen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim pfad As String = "SOFTWARE\quasarix\ExcelToCSVConverter"
 
         ' Only the exact text "de_de" selects German; a missing key or value, or any other text,
         ' gives English.
-        If RegWertFrage(pfad2, "Installer Language") = "de_de" Then
+        If RegWertFrage(pfad, "Installer Language") = "de_de" Then
 
             Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("de-DE")
 
@@ -65,13 +65,13 @@ Public Class openscreen
     ''' <summary>
     ''' Returns an empty string when the key is absent, and Nothing when only the value is absent.
     ''' </summary>
-    Function RegWertFrage(ByVal pfad2 As String, ByVal wert As String) As String
+    Function RegWertFrage(ByVal pfad As String, ByVal wert As String) As String
 
         Dim key As RegistryKey
         key = Registry.LocalMachine
         Dim reg As RegistryKey
 
-        reg = key.OpenSubKey(pfad2)
+        reg = key.OpenSubKey(pfad)
 
         If reg IsNot Nothing Then
             RegWertFrage = reg.GetValue(wert)
