@@ -8,16 +8,15 @@ Public Class worksheetdisplay
 
 
     Private Sub worksheetdisplay_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim resMan23 As System.Resources.ResourceManager = New System.Resources.ResourceManager("ExcelToCSVConverter.WinFormStrings", GetType(openscreen).Assembly)
-        Me.Text = resMan23.GetString("worksheetdisplay_header")
-        Me.Button1.Text = resMan23.GetString("worksheetdisplay_button1")
-        Me.Label1.Text = resMan23.GetString("worksheetdisplay_label1")
+        Dim Translation As System.Resources.ResourceManager = New System.Resources.ResourceManager("ExcelToCSVConverter.WinFormStrings", GetType(openscreen).Assembly)
+        Me.Text = Translation.GetString("worksheetdisplay_header")
+        Me.Button1.Text = Translation.GetString("worksheetdisplay_button1")
+        Me.Label1.Text = Translation.GetString("worksheetdisplay_label1")
         ' The base heights are reset here so that growth in setFormSize starts fresh on every
         ' load.
         Me.Height = 165
         Me.Panel1.Height = 35
         For Each c As Control In Me.Panel1.Controls
-            Dim cname = TypeName(c)
             If TypeName(c) = "RadioButton" Then
                 Me.Panel1.Controls.Clear()
                 Me.Panel1.Controls.Remove(c)
