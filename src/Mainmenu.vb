@@ -203,18 +203,18 @@ Public Class Mainmenu
         End Try
 
         'Read from input file uft-8 and write to temp file
-        Dim sw As New System.IO.StreamReader(strPathName, System.Text.Encoding.UTF8)
+        Dim sr As New System.IO.StreamReader(strPathName, System.Text.Encoding.UTF8)
         ' The append flag is True, so the temp file is deleted first. Otherwise old content would
         ' stay ahead of the new lines.
-        Dim sr As New System.IO.StreamWriter(strPathNameTMP, True, System.Text.Encoding.Default)
-        While sw.Peek >= 0
+        Dim sw As New System.IO.StreamWriter(strPathNameTMP, True, System.Text.Encoding.Default)
+        While sr.Peek >= 0
             ' Every line is rewritten with vbCrLf, so the output always uses CRLF line endings.
-            Dim byteArray() As Byte = System.Text.Encoding.Default.GetBytes(sw.ReadLine() & vbCrLf)
-            Dim dez As String = System.Text.Encoding.Default.GetString(byteArray)
-            sr.Write(dez)
+            Dim byteArray() As Byte = System.Text.Encoding.Default.GetBytes(sr.ReadLine() & vbCrLf)
+            Dim strLine As String = System.Text.Encoding.Default.GetString(byteArray)
+            sw.Write(strLine)
         End While
-        sw.Close()
         sr.Close()
+        sw.Close()
 
         'After that delete original file and rename the temp file
         Try
@@ -469,12 +469,12 @@ Public Class Mainmenu
         ' fail when the directory already exists.
         Dim diSub As IO.DirectoryInfo = di.CreateSubdirectory(Replace(System.IO.Path.GetFileName(strPathName), ".csv", ""))
         Dim strPathNameNext As String
-        Dim srTMP As String
+        Dim strHeader As String
         Dim rowCount = 0
-        srTMP = ""
+        strHeader = ""
         Dim strFileName = "file_" & rowCount & ".csv"
         Dim strPathNameTMP As String = diSub.FullName & "\" & strFileName
-        Dim sr As IO.StreamWriter
+        Dim sw As IO.StreamWriter
 
         'delete file if is exists
         Try
@@ -493,21 +493,21 @@ Public Class Mainmenu
         End Try
 
         'Read the CSV in its encoding: UTF-8, or the default one that subConvertFromUTF8 wrote
-        sr = New IO.StreamWriter(strPathNameTMP)
-        Dim sw = New IO.StreamReader(strPathName, If(CheckBox1.Checked, System.Text.Encoding.UTF8, System.Text.Encoding.Default))
+        sw = New IO.StreamWriter(strPathNameTMP)
+        Dim sr = New IO.StreamReader(strPathName, If(CheckBox1.Checked, System.Text.Encoding.UTF8, System.Text.Encoding.Default))
 
-        While sw.Peek >= 0
-            ' With the header box checked, the first line is kept in srTMP and written to file_0,
+        While sr.Peek >= 0
+            ' With the header box checked, the first line is kept in strHeader and written to file_0,
             ' and the line after it is written as the first data row. rowCount counts data rows
             ' only, so each part holds the header plus 500 rows.
             If rowCount = 0 Then
                 If CheckBox3.Checked = True Then
-                    srTMP = sw.ReadLine
-                    sr.WriteLine(srTMP)
+                    strHeader = sr.ReadLine
+                    sw.WriteLine(strHeader)
                 End If
             End If
 
-            sr.WriteLine(sw.ReadLine)
+            sw.WriteLine(sr.ReadLine)
             rowCount += 1
 
             ' Parts are named by the number of rows written before them: file_0, file_500,
@@ -515,22 +515,22 @@ Public Class Mainmenu
             ' header, or nothing at all.
             If rowCount Mod 500 = 0 Then
                 If CheckBox3.Checked = True Then
-                    sr.Close()
+                    sw.Close()
                     strFileName = "file_" & rowCount & ".csv"
                     strPathNameNext = diSub.FullName & "\" & strFileName
-                    sr = New IO.StreamWriter(strPathNameNext)
-                    sr.WriteLine(srTMP)
+                    sw = New IO.StreamWriter(strPathNameNext)
+                    sw.WriteLine(strHeader)
                 Else
-                    sr.Close()
+                    sw.Close()
                     strFileName = "file_" & rowCount & ".csv"
                     strPathNameNext = diSub.FullName & "\" & strFileName
-                    sr = New IO.StreamWriter(strPathNameNext)
+                    sw = New IO.StreamWriter(strPathNameNext)
                 End If
             End If
         End While
-        sw.Close()
-
         sr.Close()
+
+        sw.Close()
 
         ' With a header, this count excludes the header line.
         MessageBox.Show(rowCount & " " & Translation.GetString("mainmenu_message1"), Me.Text)
