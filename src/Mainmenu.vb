@@ -115,7 +115,7 @@ Public Class Mainmenu
 
     Private Sub Button3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button3.Click
 
-        Dim accessDBPath As String = TextBox1.Text
+        Dim strPathName As String = TextBox1.Text
         Dim splittedCSV As String = ""
         Dim newCSVname As String
 
@@ -125,14 +125,14 @@ Public Class Mainmenu
         exceptionsmessenger = False
 
         Try
-            If accessDBPath = String.Empty Then
+            If strPathName = String.Empty Then
                 MsgBox(Translation.GetString("mainmenu_error1content"), MsgBoxStyle.Information, Translation.GetString("mainmenu_error1header"))
                 TextBox1.Focus()
             Else
                 ' Button3 stays disabled after a run until Button2 enables it again with a new
                 ' file selection.
                 Button3.Enabled = False
-                newCSVname = ExcelToCSV(accessDBPath)
+                newCSVname = ExcelToCSV(strPathName)
 
                 ' Re-encoding runs only when CheckBox1 is unchecked. CheckBox1 starts checked, so
                 ' by default the file stays UTF-8.
@@ -243,7 +243,7 @@ Public Class Mainmenu
 
 #Region "Functions to convert Excel to CSV"
     'Funktion zur Konvertierung einer XLS zu einer CSV Datei
-    Private Function ExcelToCSV(ByVal connectionString)
+    Private Function ExcelToCSV(ByVal strPathName)
 
         'Variablen Initialisieren
         Dim oleDBDataAdapter As New OleDbDataAdapter
@@ -253,7 +253,7 @@ Public Class Mainmenu
 
         ' Excel Verbindungsstring (2007 extra 12.0)
         Dim excelConnectionString As String = "Provider=Microsoft.ACE.OLEDB.12.0;" & _
-            "Data Source=" + connectionString + ";Extended Properties=""Excel 12.0 Xml;HDR=YES"""
+            "Data Source=" + strPathName + ";Extended Properties=""Excel 12.0 Xml;HDR=YES"""
 
         'Excel Verbindung wird aufgebaut
         Dim objConnection As New OleDbConnection(excelConnectionString)
@@ -328,8 +328,8 @@ Public Class Mainmenu
         Me.Cursor = Cursors.WaitCursor
 
         'Dateiname für die CSV Datei bilden
-        Dim strPathNameTMP As String = System.IO.Path.GetDirectoryName(connectionString) & _
-            "\" & System.IO.Path.GetFileNameWithoutExtension(connectionString) & "_" & _
+        Dim strPathNameTMP As String = System.IO.Path.GetDirectoryName(strPathName) & _
+            "\" & System.IO.Path.GetFileNameWithoutExtension(strPathName) & "_" & _
             stringBuilder(strSheetToBeExported.ToString()).TrimEnd("$") & ".csv"
 
         Try
