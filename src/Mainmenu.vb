@@ -249,7 +249,6 @@ Public Class Mainmenu
         Dim oleDBDataAdapter As New OleDbDataAdapter
         Dim dsData As New DataSet
         Dim dtSheetName As DataTable
-        Dim int_ExcelSheets As Integer
 
         ' Excel Verbindungsstring (2007 extra 12.0)
         Dim excelConnectionString As String = "Provider=Microsoft.ACE.OLEDB.12.0;" & _
@@ -283,14 +282,12 @@ Public Class Mainmenu
         dtSheetName = New DataTable
         'Alle verfügbaren Tabellenblattnamen erfassen 
         dtSheetName = objConnection.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, Nothing)
-        int_ExcelSheets = 0
         ' Names left by an earlier run that failed before clearing the list are dropped first.
         listExelsheets.Clear()
         'Alle Tabellenblattnamen in eine Liste einfügen
         For Each dr In dtSheetName.Rows
 
             listExelsheets.Add(dr("TABLE_NAME").ToString())
-            int_ExcelSheets = (int_ExcelSheets) + 1
 
         Next dr
 
@@ -330,7 +327,7 @@ Public Class Mainmenu
         'Dateiname für die CSV Datei bilden
         Dim strPathNameTMP As String = System.IO.Path.GetDirectoryName(strPathName) & _
             "\" & System.IO.Path.GetFileNameWithoutExtension(strPathName) & "_" & _
-            stringBuilder(strSheetToBeExported.ToString()).TrimEnd("$") & ".csv"
+            stringBuilder(strSheetToBeExported).TrimEnd("$") & ".csv"
 
         Try
             If System.IO.File.Exists(strPathNameTMP) Then
@@ -430,16 +427,15 @@ Public Class Mainmenu
     'This sub replaces german umlaute to other letters, because the csv files are ascii encoded 
     Private Function replaceUmlaute(ByVal word As String)
         'replace in column names the umlaute
-        Dim tempExceltoCSVVariable_1 As String = word
         ' Example: "Größe" becomes "Groesse" and "Übermaß" becomes "UEbermass".
-        tempExceltoCSVVariable_1 = tempExceltoCSVVariable_1.Replace("ä", "ae")
-        tempExceltoCSVVariable_1 = tempExceltoCSVVariable_1.Replace("ö", "oe")
-        tempExceltoCSVVariable_1 = tempExceltoCSVVariable_1.Replace("ü", "ue")
-        tempExceltoCSVVariable_1 = tempExceltoCSVVariable_1.Replace("Ä", "AE")
-        tempExceltoCSVVariable_1 = tempExceltoCSVVariable_1.Replace("Ö", "OE")
-        tempExceltoCSVVariable_1 = tempExceltoCSVVariable_1.Replace("Ü", "UE")
-        tempExceltoCSVVariable_1 = tempExceltoCSVVariable_1.Replace("ß", "ss")
-        Return tempExceltoCSVVariable_1
+        word = word.Replace("ä", "ae")
+        word = word.Replace("ö", "oe")
+        word = word.Replace("ü", "ue")
+        word = word.Replace("Ä", "AE")
+        word = word.Replace("Ö", "OE")
+        word = word.Replace("Ü", "UE")
+        word = word.Replace("ß", "ss")
+        Return word
     End Function
 
     'Help function to create save file names
@@ -448,11 +444,9 @@ Public Class Mainmenu
         ' the string is supposed to hold only strings and numbers
         Dim sb As New System.Text.StringBuilder()
 
-        Dim i As Integer
         For Each letter As Char In origstring
             ' checks each character if it is a valid symbol or punctuation.
-            i = If(Char.IsSymbol(letter) OrElse Char.IsPunctuation(letter), 0, 1)
-            If i <> 0 Then sb.Append(letter)
+            If Not (Char.IsSymbol(letter) OrElse Char.IsPunctuation(letter)) Then sb.Append(letter)
         Next
 
         Return (sb.ToString)
