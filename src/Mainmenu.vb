@@ -327,7 +327,7 @@ Public Class Mainmenu
         'Dateiname für die CSV Datei bilden
         Dim strPathNameTMP As String = System.IO.Path.GetDirectoryName(strPathName) & _
             "\" & System.IO.Path.GetFileNameWithoutExtension(strPathName) & "_" & _
-            stringBuilder(strSheetToBeExported).TrimEnd("$") & ".csv"
+            removeSymbols(strSheetToBeExported).TrimEnd("$") & ".csv"
 
         Try
             If System.IO.File.Exists(strPathNameTMP) Then
@@ -439,7 +439,7 @@ Public Class Mainmenu
     End Function
 
     'Help function to create save file names
-    Private Function stringBuilder(ByVal origstring As String)
+    Private Function removeSymbols(ByVal origstring As String)
 
         ' the string is supposed to hold only strings and numbers
         Dim sb As New System.Text.StringBuilder()

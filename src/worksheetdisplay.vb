@@ -34,7 +34,7 @@ Public Class worksheetdisplay
                 .Location = New Point(40,20 +(25 * counter))
                 .TabStop = False
                 ' The label drops symbols and punctuation, while Name keeps the raw sheet name.
-                .Text = stringBuilder(allExelsheets(counter).ToString).TrimEnd("$")
+                .Text = removeSymbols(allExelsheets(counter).ToString).TrimEnd("$")
                 .Width = 150
                 If counter = 0 Then .Checked = True
             End  With
@@ -63,7 +63,7 @@ Public Class worksheetdisplay
             Me.Panel1.Height += 25
         Next
     End Sub
-    Private Function stringBuilder(origstring As String)
+    Private Function removeSymbols(origstring As String)
         Dim strBuilder As New StringBuilder()
         For Each c As Char In origstring
             If Not (Char.IsSymbol(c) OrElse Char.IsPunctuation(c)) Then
